@@ -894,7 +894,7 @@ namespace tpGraph
                 tt = data / 600;
                 if ((int)tt == tt)
                 {
-                    d = (int)(tt);
+                    d = (int)(tt) * 10;
                 }
                 else
                 {
@@ -997,7 +997,7 @@ namespace tpGraph
             Bitmap bmp = CaptureControl(this);
             // With no format argument the bitmap is saved as PNG, overwriting an earlier capture
             // at the same path.
-            bmp.Save(bmpName);
+            bmp.Save(bmpName.Replace('\\', Path.DirectorySeparatorChar));
             bmp.Dispose();
             // Process.Start on a file path opens it with the program associated with .png.
             System.Diagnostics.Process.Start(bmpName);
