@@ -64,7 +64,7 @@ Public Module Ui
     End Sub
 End Module
 
-''' <summary>Closes each modal dialog that opens on this thread while it lives.</summary>
+''' <summary>Closes each modal dialog that opens while it lives, from the dialog's own loop.</summary>
 Public Class DialogCloser
     Implements IDisposable
 
@@ -72,22 +72,27 @@ Public Class DialogCloser
     Private ReadOnly answer As DialogResult
     Private ReadOnly handle As Action(Of Form)
     Private ReadOnly seen As New HashSet(Of Form)
-    Private WithEvents timer As New Windows.Forms.Timer() With {.Interval = 50}
+    Private ReadOnly timer As Threading.Timer
 
     ''' <param name="handle">Does what a user does in the dialog; by default it is answered.</param>
     Public Sub New(Optional answer As DialogResult = DialogResult.OK, Optional handle As Action(Of Form) = Nothing)
         Me.answer = answer
         Me.handle = handle
-        timer.Start()
+        timer = New Threading.Timer(AddressOf OnTick, Nothing, 50, 50)
     End Sub
 
-    Private Sub OnTick(sender As Object, e As EventArgs) Handles timer.Tick
-        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible).ToList()
-            If Not seen.Add(f) Then Continue For
-            Dim text = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-            Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
-            If handle IsNot Nothing Then handle(f) Else f.DialogResult = answer
-        Next
+    ' Polls from a pool thread, so a dialog that the handler opens is closed as well.
+    Private Sub OnTick(state As Object)
+        SyncLock seen
+            For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                If Not f.Modal OrElse Not f.Visible OrElse Not f.IsHandleCreated OrElse Not seen.Add(f) Then Continue For
+                f.BeginInvoke(New Action(Sub()
+                                             Dim text = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                                             Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
+                                             If handle IsNot Nothing Then handle(f) Else f.DialogResult = answer
+                                         End Sub))
+            Next
+        End SyncLock
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

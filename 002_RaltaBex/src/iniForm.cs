@@ -323,14 +323,14 @@ namespace RaltaBex {
             // must name a folder before this runs, since it is also where iniWrite saves. A list
             // is filled only when more than one file matches; with a single match the list stays
             // empty.
-            files = System.IO.Directory.GetFiles(path, "JbmMain*.txt");
+            files = System.IO.Directory.GetFiles(path, "jbmMain*.txt");
             len = files.Length;
             if (len > 1) {
                 for (int i = 0; i < len; i++) {
                     inputLine = files[i];
-                    // Keeps only the name after the last backslash, which is what the entry
+                    // Keeps only the name after the last directory separator, which is what the entry
                     // stores.
-                    ix = inputLine.LastIndexOf("\\");
+                    ix = inputLine.LastIndexOf(System.IO.Path.DirectorySeparatorChar);
                     inputLine = inputLine.Substring(ix + 1);
                     this.ComboBox7.Items.Add(inputLine);
                 }
@@ -340,7 +340,7 @@ namespace RaltaBex {
             if (len > 1) {
                 for (int i = 0; i < len; i++) {
                     inputLine = paths[i];
-                    ix = inputLine.LastIndexOf("\\");
+                    ix = inputLine.LastIndexOf(System.IO.Path.DirectorySeparatorChar);
                     inputLine = inputLine.Substring(ix + 1);
                     this.ComboBox8.Items.Add(inputLine);
                 }
@@ -351,7 +351,7 @@ namespace RaltaBex {
             if (len > 1) {
                 for (int i = 0; i < len; i++) {
                     inputLine = files[i];
-                    ix = inputLine.LastIndexOf("\\");
+                    ix = inputLine.LastIndexOf(System.IO.Path.DirectorySeparatorChar);
                     inputLine = inputLine.Substring(ix + 1);
                     this.ComboBox9.Items.Add(inputLine);
                 }
@@ -573,7 +573,7 @@ namespace RaltaBex {
         /// user then saves, and that save first copies the current file over the backup.
         /// </summary>
         private void button2_Click(object sender, System.EventArgs e) {
-            string filename = Form1.path + "\\JbmTplistBk.ini";
+            string filename = Form1.path + "\\JbmTpListBk.ini";
             if (!System.IO.File.Exists(filename)) {
                 System.Windows.Forms.MessageBox.Show("復元のためのファイルは存在しません", "警告", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error);
                 return;

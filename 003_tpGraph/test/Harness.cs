@@ -68,32 +68,38 @@ public static class Ui
         (T)target.GetType().GetField(name, BindingFlags.Instance | BindingFlags.NonPublic | BindingFlags.Public).GetValue(target);
 }
 
-/// <summary>Closes each modal dialog that opens on this thread while it lives.</summary>
+/// <summary>Closes each modal dialog that opens while it lives, from the dialog's own loop.</summary>
 public sealed class DialogCloser : IDisposable
 {
     public readonly List<string> Messages = new List<string>();
     readonly DialogResult answer;
     readonly Action<Form> handle;
     readonly HashSet<Form> seen = new HashSet<Form>();
-    readonly System.Windows.Forms.Timer timer = new System.Windows.Forms.Timer { Interval = 50 };
+    readonly System.Threading.Timer timer;
 
     /// <param name="handle">Does what a user does in the dialog; by default it is answered.</param>
     public DialogCloser(DialogResult answer = DialogResult.OK, Action<Form> handle = null)
     {
         this.answer = answer;
         this.handle = handle;
-        timer.Tick += OnTick;
-        timer.Start();
+        timer = new System.Threading.Timer(OnTick, null, 50, 50);
     }
 
-    void OnTick(object sender, EventArgs e)
+    // Polls from a pool thread, so a dialog that the handler opens is closed as well.
+    void OnTick(object state)
     {
-        foreach (var f in Application.OpenForms.Cast<Form>().Where(x => x.Modal && x.Visible).ToList())
+        lock (seen)
         {
-            if (!seen.Add(f)) continue;
-            var text = f.GetType().GetField("msgbox_text", BindingFlags.Instance | BindingFlags.NonPublic);
-            Messages.Add(text == null ? f.Text : (string)text.GetValue(f));
-            if (handle != null) handle(f); else f.DialogResult = answer;
+            foreach (var f in Application.OpenForms.Cast<Form>().ToList())
+            {
+                if (!f.Modal || !f.Visible || !f.IsHandleCreated || !seen.Add(f)) continue;
+                f.BeginInvoke(new Action(() =>
+                {
+                    var text = f.GetType().GetField("msgbox_text", BindingFlags.Instance | BindingFlags.NonPublic);
+                    Messages.Add(text == null ? f.Text : (string)text.GetValue(f));
+                    if (handle != null) handle(f); else f.DialogResult = answer;
+                }));
+            }
         }
     }
 
