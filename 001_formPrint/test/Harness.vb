@@ -38,6 +38,10 @@ Public Module Ui
                          Catch ex As Exception
                              err = Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex)
                          End Try
+                         ' A test that failed half-way leaves no window for the next one.
+                         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                             f.Dispose()
+                         Next
                          done.Set()
                      End Sub)
             done.Wait()

@@ -42,6 +42,8 @@ public static class Ui
             {
                 try { body(); }
                 catch (Exception ex) { err = ExceptionDispatchInfo.Capture(ex); }
+                // A test that failed half-way leaves no window for the next one.
+                foreach (var f in Application.OpenForms.Cast<Form>().ToList()) f.Dispose();
                 done.Set();
             });
             done.Wait();

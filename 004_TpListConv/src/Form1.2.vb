@@ -26,7 +26,7 @@ Partial Public Class Form1
         Next
         Return String.Empty
     End Function
-    Private Sub Button4_Click(sender As Object, e As EventArgs)
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
 
         ' Conversion requires the decode step to have run. Each check exits before any file or
         ' folder is touched.

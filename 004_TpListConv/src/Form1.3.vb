@@ -117,6 +117,8 @@ Partial Public Class Form1
 
     Public desFolder As String
     Public htmlPFile As String
+    Public mainPFile As String
+    Public excelPFile As String
 
     ''' <summary>
     ''' Writes the whole HTML parameter file in this order: control section, overall section,
@@ -178,7 +180,7 @@ Partial Public Class Form1
                   TextBox166.Text, atr1, bkColer2, htmlPF)
 
         atr1 = "マシンパス名,"
-        setGloval(TextBox55.Text, TextBox56.Text, TextBox57.Text, TextBox110.Text, _
+        setGloval(TextBox61.Text, TextBox62.Text, TextBox63.Text, TextBox110.Text, _
                   TextBox167.Text, atr1, bkColer2, htmlPF)
 
         atr1 = "ポストファイル名,"
@@ -612,7 +614,7 @@ Partial Public Class Form1
         Return rNo
     End Function
 
-    Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged
         ' CheckedChanged fires both for the button being cleared and for the one being set. Acting
         ' only when Checked is True makes gClear and winSet run once per switch.
         If RadioButton1.Checked = False Then
@@ -623,7 +625,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.CheckedChanged
         If RadioButton2.Checked = False Then
             Exit Sub
         Else
