@@ -697,7 +697,7 @@ Partial Public Class Form1
                 Else
                     addKihon(f(0).Trim, f(1).Trim)
                 End If
-            ElseIf mode = "[cycle]" And f.Length >= 2 And f.Length <= 5 Then
+            ElseIf mode = "[cycle]" And f.Length >= 2 And f.Length <= 5 AndAlso IsNumeric(f(0)) Then
                 addCycle(cnt, f, 0, False)
                 cnt += 1
             Else
