@@ -1,7 +1,6 @@
 using System;
 using System.IO;
 using System.Linq;
-using System.Text;
 using System.Windows.Forms;
 using RaltaBex;
 using Xunit;
@@ -239,7 +238,6 @@ public class Form1Tests
             // Keys 0, 1, 7, 9, 12, 13 and 15 to 18 are left out when blank.
             Assert.Equal(d.key.Where((k, i) => !new[] { 0, 1, 7, 9, 12, 13, 15, 16, 17, 18 }.Contains(i)), keys);
             var lines = File.ReadAllLines(file);
-            Assert.StartsWith("出力フォルダフラグ", lines.Single(l => l.StartsWith("出力フォルダフラグ")));
             Assert.Equal("0", lines.Single(l => l.StartsWith("出力フォルダフラグ")).Split('=')[1].Trim());
             Assert.Equal(string.Empty, d.TextBox5.Text);
             Assert.Equal("0", d.TextBox58.Text);
