@@ -286,6 +286,8 @@ Public Class Form1
         Result = PrintDialog1.ShowDialog()
 
         If Result = DialogResult.OK Then
+            cnt = 0
+            page = 1
             PrintDocument1.Print()
         End If
     End Sub

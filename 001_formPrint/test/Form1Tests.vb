@@ -176,6 +176,12 @@ Public Class Form1Tests
                    Assert.Equal({"1:0", "2:6", "3:12"}, twoAcross.Select(Function(p) p(0) & ":" & p(1)))
                    Dim again = Preview(f, Sub() f.Button1.PerformClick())
                    Assert.Equal({"1:0", "2:6", "3:12"}, again.Select(Function(p) p(0) & ":" & p(1)))
+                   Dim fromDialog = Preview(f, Sub()
+                                                   Using New DialogCloser(DialogResult.OK)
+                                                       f.Button4.PerformClick()
+                                                   End Using
+                                               End Sub)
+                   Assert.Equal({"1:0", "2:6", "3:12"}, fromDialog.Select(Function(p) p(0) & ":" & p(1)))
                    Close(f)
                End Sub)
     End Sub

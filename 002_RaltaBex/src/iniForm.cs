@@ -561,7 +561,7 @@ namespace RaltaBex {
 
             // The footer lines start with "///" so iniRead skips them when the file is read again.
             des.WriteLine("///---------------------------------------------------------");
-            des.WriteLine("/// ファイル更新日時 : " + Microsoft.VisualBasic.DateAndTime.Now.ToString("yyyy年MM月dd日 hh:mm:ss"));
+            des.WriteLine("/// ファイル更新日時 : " + Microsoft.VisualBasic.DateAndTime.Now.ToString("yyyy年MM月dd日 HH:mm:ss"));
             des.WriteLine("///---------------------------------------------------------");
 
             des.Close();
