@@ -164,8 +164,8 @@ Partial Public Class Form1
                   TextBox159.Text, atr1, bkColer2, htmlPF)
 
         atr1 = "日付と時間,"
-        setGloval(TextBox52.Text, TextBox53.Text, TextBox54.Text, TextBox102.Text, _
-                  TextBox159.Text, atr1, bkColer2, htmlPF)
+        setGloval(TextBox52.Text, TextBox53.Text, TextBox54.Text, TextBox103.Text, _
+                  TextBox160.Text, atr1, bkColer2, htmlPF)
 
         atr1 = "MCXファイル名,"
         setGloval(TextBox28.Text, TextBox29.Text, TextBox30.Text, TextBox170.Text, _

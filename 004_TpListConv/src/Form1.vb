@@ -666,9 +666,10 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Gives each list and picture the sheet number of the slot it was read in, and each list
-    ''' that sheet's attribute text.
+    ''' that sheet's attribute text; makeHtmlPFile takes the attributes read from attriNoHtm.
     ''' </summary>
     Private Sub finishSheets(ByVal listSlot As List(Of Integer), ByVal bmpSlot As List(Of Integer))
+        Array.Copy(attriNo, attriNoHtm, attriNo.Length)
         For l = 0 To noOfList - 1
             listSheetNo(l) = sheetNo(listSlot(l))
             listSheetLabels()(l).Text = listSheetNo(l).ToString
@@ -697,7 +698,7 @@ Partial Public Class Form1
                 Else
                     addKihon(f(0).Trim, f(1).Trim)
                 End If
-            ElseIf mode = "[cycle]" And f.Length >= 2 And f.Length <= 5 AndAlso IsNumeric(f(0)) Then
+            ElseIf mode = "[cycle]" And f.Length >= 2 And f.Length <= 5 AndAlso IsNumeric(f(0)) AndAlso f.Skip(2).All(Function(x) x.Trim = String.Empty Or IsNumeric(x)) Then
                 addCycle(cnt, f, 0, False)
                 cnt += 1
             Else
@@ -764,7 +765,7 @@ Partial Public Class Form1
                 Else
                     addKihon(aLine.Substring(0, eq).Trim, aLine.Substring(eq + 1).Trim)
                 End If
-            ElseIf mode = "[cycle]" And f.Length >= 3 And f.Length <= 6 AndAlso IsNumeric(f(0)) AndAlso IsNumeric(f(1)) Then
+            ElseIf mode = "[cycle]" And f.Length >= 3 And f.Length <= 6 AndAlso IsNumeric(f(0)) AndAlso IsNumeric(f(1)) AndAlso f.Skip(3).All(Function(x) x.Trim = String.Empty Or IsNumeric(x)) Then
                 If CInt(f(1)) <> 0 Or f(2).Trim <> String.Empty Then
                     addCycle(CInt(f(0)), f, 1, True)
                 End If

@@ -358,6 +358,8 @@ Public Class Form1Tests
                    Next
                    IO.File.WriteAllLines(pws(0), {"[基本情報]", "注番 A-1001"})
                    Assert.Equal({"解読できない行があります : 注番 A-1001"}, Click(f.Button3))
+                   IO.File.WriteAllLines(pws(0), {"[cycle]", "83" & TAB & "深穴" & TAB & "abc"})
+                   Assert.Equal({"解読できない行があります : 83" & TAB & "深穴" & TAB & "abc"}, Click(f.Button3))
                    f.TextBox48.Text = dir
                    f.TextBox49.Text = "main.txt"
                    f.TextBox50.Text = "excel.txt"
@@ -368,6 +370,24 @@ Public Class Form1Tests
                    f.TextBox97.Text = pws(0)
                    f.TextBox98.Text = Path.Combine(dir, "none.txt")
                    Assert.Equal({"Excelﾊﾟﾗﾒｰﾀ " & f.TextBox98.Text & " が存在しません"}, Click(f.Button3))
+                   IO.File.WriteAllLines(pws(0), {"[cycle]", "1, 83, 深穴, abc"})
+                   f.TextBox98.Text = pws(1)
+                   Assert.Equal({"解読できない行があります : 1, 83, 深穴, abc"}, Click(f.Button3))
+                   Close(f)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HtmlAloneTakesTheDecodedAttributesAndTheFourthSheetsDateAndTime()
+        Ui.Run(Sub()
+                   Dim dir = NewFolder()
+                   Dim f = Decoded(dir)
+                   IO.File.WriteAllLines(f.TextBox47.Text, {"[Inf01]", "No. = 1", "型式 = 工具", "[Inf02]", "No. = 2", "[Inf03]", "No. = 3", "[Inf04]", "No. = 4", "日付と時間 = G1"})
+                   Assert.Empty(Click(f.Button3))
+                   Assert.Equal({"パラメータの変換を終了しました。"}, Convert(f, dir, "main.txt", "", "html.txt"))
+                   Dim html = ReadBack(Path.Combine(dir, "html.txt"))
+                   Assert.Contains("日付と時間,                #FFFF99, 左,    #FFFFFF, 中央", html)
+                   Assert.Equal(" <TOOL>", html(Array.IndexOf(html, "[sheet4]") + 2))
                    Close(f)
                End Sub)
     End Sub
