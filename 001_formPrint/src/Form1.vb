@@ -26,7 +26,10 @@ Public Class Form1
         objMutex = New System.Threading.Mutex(False, "fromPrint")
         If objMutex.WaitOne(0, False) = False Then
             MessageBox.Show(" このプログラムはすでに起動しています。", "停止")
+            ' This copy holds no mutex; FormClosing lets it close without asking.
+            objMutex = Nothing
             Me.Close()
+            Exit Sub
         End If
 
         'ファイル情報読み込み
@@ -36,51 +39,53 @@ Public Class Form1
         ' between the first and second "=" is kept. A line without "=" throws.
         Dim inp As System.IO.StreamReader = New System.IO.StreamReader( _
                                                exePathFile, System.Text.Encoding.Default)
-        Dim str As String = String.Empty
-        str = inp.ReadLine()
-        Dim ss As String = str
-        Dim spData() As String = ss.Split("="c)
-        title = spData(1).Trim
+        Try
+            Dim str As String = String.Empty
+            str = inp.ReadLine()
+            Dim ss As String = str
+            Dim spData() As String = ss.Split("="c)
+            title = spData(1).Trim
 
-        str = inp.ReadLine()
-        ss = str
-        spData = ss.Split("="c)
-        mcxFile = spData(1).Trim
-
-        str = inp.ReadLine()
-        ss = str
-        spData = ss.Split("="c)
-        spData(1) = spData(1).Trim
-        kosuu = Convert.ToInt32(spData(1))
-
-        ' This gives kosuu + 1 slots, of which only the first kosuu are filled. kosuu must be at
-        ' least 1 for fName(0) below to be set.
-        ReDim fName(kosuu)
-        ReDim opName(kosuu)
-        ReDim timeStr(kosuu)
-
-        For ix As Integer = 0 To kosuu - 1
             str = inp.ReadLine()
             ss = str
             spData = ss.Split("="c)
-            spData(1) = spData(1).Trim
-            fName(ix) = spData(1)
+            mcxFile = spData(1).Trim
 
             str = inp.ReadLine()
             ss = str
             spData = ss.Split("="c)
             spData(1) = spData(1).Trim
-            opName(ix) = spData(1)
+            kosuu = Convert.ToInt32(spData(1))
 
-            str = inp.ReadLine()
-            ss = str
-            spData = ss.Split("="c)
-            spData(1) = spData(1).Trim
-            timeStr(ix) = spData(1)
-        Next
+            ' This gives kosuu + 1 slots, of which only the first kosuu are filled. kosuu must be at
+            ' least 1 for fName(0) below to be set.
+            ReDim fName(kosuu)
+            ReDim opName(kosuu)
+            ReDim timeStr(kosuu)
 
-        inp.Close()
-        inp.Dispose()
+            For ix As Integer = 0 To kosuu - 1
+                str = inp.ReadLine()
+                ss = str
+                spData = ss.Split("="c)
+                spData(1) = spData(1).Trim
+                fName(ix) = spData(1)
+
+                str = inp.ReadLine()
+                ss = str
+                spData = ss.Split("="c)
+                spData(1) = spData(1).Trim
+                opName(ix) = spData(1)
+
+                str = inp.ReadLine()
+                ss = str
+                spData = ss.Split("="c)
+                spData(1) = spData(1).Trim
+                timeStr(ix) = spData(1)
+            Next
+        Finally
+            inp.Close()
+            inp.Dispose()
+        End Try
 
         PictureBox1.Image = Image.FromFile(fName(0))
         ' This is taken once at load, so every print shows the load time.
@@ -194,6 +199,7 @@ Public Class Form1
                 Next xx
             End If
             e.Graphics.DrawImage(pictureImage, x, y, imageWidth, imageHeight)
+            pictureImage.Dispose()
             e.Graphics.DrawRectangle(Pens.Black, x, y, imageWidth, imageHeight)
 
             e.Graphics.DrawString(opName(cnt), font2, Brushes.Black, x, y + imageHeight + 8)
@@ -293,7 +299,8 @@ Public Class Form1
     End Sub
 
     Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        ' This asks on every close, including the one from Button3.
+        ' This asks on every close, including the one from Button3, but not in a refused second copy.
+        If objMutex Is Nothing Then Exit Sub
         Dim result = MessageBox.Show("ﾌﾟﾘﾝﾀｰ出力プログラムを終了します。よろしいですか?", "問い合わせ", MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
 
         If result = Windows.Forms.DialogResult.Cancel Then
@@ -303,8 +310,9 @@ Public Class Form1
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        ''オブジェクトの破棄
-        objMutex.Close()
         Me.Close()
+        ''オブジェクトの破棄
+        ' Only once the close went ahead: after Cancel the program runs on and keeps its mutex.
+        If Me.IsDisposed Then objMutex.Close()
     End Sub
 End Class
