@@ -166,7 +166,7 @@ namespace RaltaBex
 			int noOfDarr;
 			// The file is read in the system default ANSI code page, and mFileOut writes with the
 			// same encoding, so both sides of a round trip agree on the bytes.
-			StreamReader sr = new StreamReader(mFile, System.Text.Encoding.Default);
+			using StreamReader sr = new StreamReader(mFile, System.Text.Encoding.Default);
 
 			noOfCol = 0;
 			cycCnt = 0;
@@ -275,8 +275,7 @@ namespace RaltaBex
 		//'---------------------------------------------------------------------------------------------------
 		public static bool mFileOut(String mFile)
 		{
-			StreamWriter sw;
-			sw = new StreamWriter(mFile, false, System.Text.Encoding.Default);
+			using StreamWriter sw = new StreamWriter(mFile, false, System.Text.Encoding.Default);
 
 			String lineSen = "'-----------------------------------------------------------------";
 			String aLine = string.Empty;
@@ -351,9 +350,11 @@ namespace RaltaBex
 
 				asc = cycName[i];
 				wl = getLeng(asc);
-				// The name is padded to 22 units. The fields after it are added with ',' directly
-				// after the padding.
-				asc+= Strings.Space((22 - wl));
+				// The name is padded to 22 units; a longer name is written as it is. The fields
+				// after it are added with ',' directly after the padding.
+				if(wl < 22) {
+					asc+= Strings.Space((22 - wl));
+				}
 
 				wn = aLine + aTxt + asc;
 

@@ -31,7 +31,7 @@ namespace RaltaBex {
         /// </summary>
         public string[] line2 = new string[38];
         /// <summary>
-        /// Whole-line comments. Only 38 fit, because the array has a fixed size.
+        /// Whole-line comments. iniRead doubles the array when a file holds more than fit.
         /// </summary>
         public string[] com = new string[38];
 
@@ -79,7 +79,6 @@ namespace RaltaBex {
         /// were.
         /// </summary>
         public void iniRead(string fileName) {
-            System.IO.StreamReader @in;
             string inputLine, key, value, correntLine, comment;
             int eq, ix, len;
             string[] files, paths;
@@ -116,22 +115,23 @@ namespace RaltaBex {
             this.TextBox45.Text = string.Empty; this.Label81.Text = string.Empty;
             this.TextBox3.Text = string.Empty; this.Label8.Text = string.Empty;
             this.TextBox4.Text = string.Empty; this.Label10.Text = string.Empty;
+            this.TextBox5.Text = string.Empty; this.Label83.Text = string.Empty;
             this.TextBox6.Text = string.Empty; this.Label85.Text = string.Empty;
             this.TextBox7.Text = string.Empty; this.Label87.Text = string.Empty;
             this.TextBox46.Text = string.Empty; this.Label89.Text = string.Empty;
             this.TextBox47.Text = string.Empty; this.Label91.Text = string.Empty;
             this.TextBox48.Text = string.Empty; this.Label93.Text = string.Empty;
             this.TextBox49.Text = string.Empty; this.Label95.Text = string.Empty;
-            this.Label97.Text = string.Empty;
-            this.Label99.Text = string.Empty;
-            this.Label101.Text = string.Empty;
-            this.Label103.Text = string.Empty;
-            this.Label105.Text = string.Empty;
-            this.Label107.Text = string.Empty;
-            this.Label109.Text = string.Empty;
-            this.Label111.Text = string.Empty;
-            this.Label113.Text = string.Empty;
-            this.Label115.Text = string.Empty;
+            this.TextBox50.Text = string.Empty; this.Label97.Text = string.Empty;
+            this.TextBox51.Text = string.Empty; this.Label99.Text = string.Empty;
+            this.TextBox52.Text = string.Empty; this.Label101.Text = string.Empty;
+            this.TextBox53.Text = string.Empty; this.Label103.Text = string.Empty;
+            this.TextBox54.Text = string.Empty; this.Label105.Text = string.Empty;
+            this.TextBox55.Text = string.Empty; this.Label107.Text = string.Empty;
+            this.TextBox56.Text = string.Empty; this.Label109.Text = string.Empty;
+            this.TextBox57.Text = string.Empty; this.Label111.Text = string.Empty;
+            this.TextBox58.Text = string.Empty; this.Label113.Text = string.Empty;
+            this.TextBox59.Text = string.Empty; this.Label115.Text = string.Empty;
 
             // Shows the last write time of the file just read. After a restore, this is the
             // backup's time.
@@ -139,7 +139,7 @@ namespace RaltaBex {
 
             // Encoding.Default is the system ANSI code page. iniWrite uses the same encoding, so
             // the Japanese keys and comments round-trip only while both sides agree.
-            @in = new System.IO.StreamReader(fileName, System.Text.Encoding.Default);
+            using System.IO.StreamReader @in = new System.IO.StreamReader(fileName, System.Text.Encoding.Default);
 
             inputLine = "";
             this.noOfLine = 0;
@@ -153,6 +153,7 @@ namespace RaltaBex {
                     // Whole-line comments are kept apart from entries and are all written before
                     // the entries on save. Their position among the entries is not preserved.
                     if (inputLine.StartsWith("//", StringComparison.Ordinal)) {
+                        if (this.noOfCom == this.com.Length) Array.Resize(ref this.com, this.noOfCom * 2);
                         this.com[this.noOfCom] = inputLine;
                         this.noOfCom++;
                     } else {
@@ -163,10 +164,11 @@ namespace RaltaBex {
                         if (ix != -1) {
                             correntLine = inputLine.Substring(0, ix);
                             comment = inputLine.Substring(ix);
-                            // The part before the comment must contain '='. The value is the text
-                            // between the first and second '='; anything after a second '=' is
-                            // dropped.
+                            // A line with no '=' before the comment is skipped. The value is the
+                            // text between the first and second '='; anything after a second '='
+                            // is dropped.
                             string[] _tmp = correntLine.Split('=');
+                            if (_tmp.Length < 2) continue;
                             key = _tmp[0].Trim();
                             value = _tmp[1].Trim();
 

@@ -203,6 +203,7 @@ public class Form1Tests
                 "未知のキー = 9 // unknown",
                 "メインファイル = jbmMain2.txt // main file。more text",
                 "工具番号 = T // tool。no cut",
+                "工具直径 10 // no equals sign",
                 "// second comment",
                 "マニュアル入力 = 1 // manual",
             });
@@ -218,6 +219,7 @@ public class Form1Tests
             Assert.Equal(" main file", d.Label65.Text);
             Assert.Equal("// main file。more text", d.line2[2]);
             Assert.Equal(" tool。no cut", d.Label68.Text);
+            Assert.Equal(string.Empty, d.TextBox37.Text);
             Assert.Equal("1", d.TextBox59.Text);
             d.Dispose();
         });
@@ -254,7 +256,8 @@ public class Form1Tests
         var dir = NewFolder();
         var file = Path.Combine(dir, "jbmMain1.txt");
         File.WriteAllText(file, MainFile +
-            "4,    6,    タップ,  1\n5,    8,    リーマ,  2.5\n6,    10,   G83_01,  3\n7,    11,   G83_02,  4\n8,    7,    その他,  9,  9,  9\n");
+            "4,    6,    タップ,  1\n5,    8,    リーマ,  2.5\n6,    10,   G83_01,  3\n7,    11,   G83_02,  4\n8,    7,    その他,  9,  9,  9\n" +
+            "9,    5,    深穴ドリル・ステップ送り・切りくず排出サイクル,  1\n");
         comH.mParRead(file);
         comH.mFileOut(file);
         var cycles = File.ReadAllLines(file).SkipWhile(l => l != "[cycle]").Skip(2).TakeWhile(l => !l.StartsWith("'")).ToArray();
@@ -268,9 +271,10 @@ public class Form1Tests
             "6,    10,   " + Pad("G83_01") + ",3.0",
             "7,    11,   " + Pad("G83_02") + ",4.0",
             "8,    7,    その他",
+            "9,    5,    深穴ドリル・ステップ送り・切りくず排出サイクル,1.0",
         }, cycles);
         comH.mParRead(file);
-        Assert.Equal(9, comH.cycCnt);
+        Assert.Equal(10, comH.cycCnt);
         Assert.Equal(new[] { 2.0, 1.5, -99999 }, new[] { comH.cycRetract[1], comH.cycRetract[2], comH.cycRetract[3] });
         Assert.Equal(3.0, comH.cycApproach[2]);
         Assert.Equal(0.5, comH.cycShift[3]);
