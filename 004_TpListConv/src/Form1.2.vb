@@ -285,9 +285,10 @@ Partial Public Class Form1
 
         tStr = tStr2
 
-        ' The split is at the first dot anywhere in the path, so a dot in a folder name moves the
-        ' insertion point, for example C:\v1.2\a.xls gives C:\v1Out.2\a.xls.
+        ' tStr is now the file name alone. The split is at its first dot, for example a.b.xls
+        ' gives aOut.b.xls; a name without a dot gets Out at its end.
         Dim leng As Integer = tStr.IndexOf(".")
+        If leng = -1 Then leng = tStr.Length
         Dim str2 As String = tStr.Substring(leng)
         Dim str3 As String = tStr.Substring(0, leng) & "Out" & str2
 
