@@ -40,20 +40,16 @@ Public Class Form1
         Dim inp As System.IO.StreamReader = New System.IO.StreamReader( _
                                                exePathFile, System.Text.Encoding.Default)
         Try
-            Dim str As String = String.Empty
-            str = inp.ReadLine()
-            Dim ss As String = str
-            Dim spData() As String = ss.Split("="c)
+            Dim str As String = inp.ReadLine()
+            Dim spData() As String = str.Split("="c)
             title = spData(1).Trim
 
             str = inp.ReadLine()
-            ss = str
-            spData = ss.Split("="c)
+            spData = str.Split("="c)
             mcxFile = spData(1).Trim
 
             str = inp.ReadLine()
-            ss = str
-            spData = ss.Split("="c)
+            spData = str.Split("="c)
             spData(1) = spData(1).Trim
             kosuu = Convert.ToInt32(spData(1))
 
@@ -65,20 +61,17 @@ Public Class Form1
 
             For ix As Integer = 0 To kosuu - 1
                 str = inp.ReadLine()
-                ss = str
-                spData = ss.Split("="c)
+                spData = str.Split("="c)
                 spData(1) = spData(1).Trim
                 fName(ix) = spData(1)
 
                 str = inp.ReadLine()
-                ss = str
-                spData = ss.Split("="c)
+                spData = str.Split("="c)
                 spData(1) = spData(1).Trim
                 opName(ix) = spData(1)
 
                 str = inp.ReadLine()
-                ss = str
-                spData = ss.Split("="c)
+                spData = str.Split("="c)
                 spData(1) = spData(1).Trim
                 timeStr(ix) = spData(1)
             Next
@@ -121,7 +114,6 @@ Public Class Form1
         Dim imgWidth As Integer
         Dim imgHeight As Integer
         Dim mojiColor As Color
-        Dim fillColor As Color
         Dim dColor As Color
         Dim pixColor As Color
 
@@ -159,18 +151,12 @@ Public Class Form1
         e.Graphics.DrawString(title, font5, Brushes.Black, 200, 55)
         e.Graphics.DrawString("Mastercam File : " & mcxFile, font4, Brushes.Black, 50, 90)
 
-        Dim str As String = dt
-        e.Graphics.DrawString(str, font3, Brushes.Black, 590, 90)
+        e.Graphics.DrawString(dt, font3, Brushes.Black, 590, 90)
 
-        fillColor = Color.White
         dColor = Color.Black
 
         Dim x As Integer = 50
         Dim y As Integer = 120
-
-        Dim op_str1 As String = String.Empty
-        Dim op_str2 As String = String.Empty
-        Dim op_str3 As String = String.Empty
 
         Dim line_cnt As Integer = 0
         Do
@@ -239,7 +225,6 @@ Public Class Form1
     Private Function getLeng(ByVal data As String) As Integer
         Dim len As Integer
         Dim len1 As Integer
-        Dim mLen1 As Integer
         Dim asc1 As Integer
         Dim str As String
         Dim ix As Integer
@@ -263,14 +248,12 @@ Public Class Form1
             End If
         Next
 
-        mLen1 = len1
-
-        getLeng = mLen1
+        getLeng = len1
     End Function
 
     Private Function setLeng(ByVal data As String, ByVal leng As Integer) As String
         Dim len As Integer
-        Dim sLen As Object
+        Dim sLen As Integer
 
         len = getLeng(data)
 
