@@ -68,7 +68,7 @@ namespace RaltaBex
 			int result= 0;
 			if(self==null) return result;
 			char[] ch = self.ToCharArray();
-			int adgin = self.Length-1;
+			int place = self.Length-1;
 			foreach(char c in ch)
 			{
 				// Only uppercase A-Z are accepted. A lowercase letter or any other character makes
@@ -77,7 +77,7 @@ namespace RaltaBex
 				if(m<1 || m>26) return 0;
 				// The most significant letter comes first. For example, "BA" gives 2*26 + 1*1 =
 				// 53.
-				result+= m * (int)Math.Pow(26, adgin--);
+				result+= m * (int)Math.Pow(26, place--);
 			}
 			return result;
 		}
@@ -220,21 +220,20 @@ namespace RaltaBex
 					cycNo[cycCnt] = Convert.ToInt32(darr[0]);
 					cycType[cycCnt] = Convert.ToInt32(darr[1]);
 					cycName[cycCnt] = darr[2];
-					// -99999 marks a missing value, the same as bigData. Empty or absent trailing
-					// fields keep it.
-					cycRetract[cycCnt] = -99999d;
-					cycApproach[cycCnt] = -99999d;
-					cycShift[cycCnt] = -99999d;
+					// bigData marks a missing value. Empty or absent trailing fields keep it.
+					cycRetract[cycCnt] = bigData;
+					cycApproach[cycCnt] = bigData;
+					cycShift[cycCnt] = bigData;
 					if(noOfDarr >= 4) {
 						if(darr[3]== string.Empty) {
-							cycRetract[cycCnt] = -99999d;
+							cycRetract[cycCnt] = bigData;
 						} else {
 							cycRetract[cycCnt] = Convert.ToDouble(darr[3]);
 						}
 					}
 					if(noOfDarr >= 5) {
 						if(darr[4]== string.Empty) {
-							cycApproach[cycCnt] = -99999d;
+							cycApproach[cycCnt] = bigData;
 						} else {
 							cycApproach[cycCnt] = Convert.ToDouble(darr[4]);
 						}
@@ -243,7 +242,7 @@ namespace RaltaBex
 					// more fields keeps shift at -99999.
 					if(noOfDarr == 6) {
 						if(darr[5]== string.Empty) {
-							cycShift[cycCnt] = -99999d;
+							cycShift[cycCnt] = bigData;
 						} else {
 							cycShift[cycCnt] = Convert.ToDouble(darr[5]);				
 						}
@@ -294,7 +293,7 @@ namespace RaltaBex
 			if(spc< 0) {
 				aLine+= " *";
 			} else {
-				aLine+= Strings.Space((90 - wl)) + "*";
+				aLine+= Strings.Space(spc) + "*";
 			}
 			sw.WriteLine(aLine);
 
@@ -309,7 +308,7 @@ namespace RaltaBex
 			wl = getLeng(aLine);
 			// Unlike the file name row, this row has no check for negative padding. It relies on
 			// the date text staying under 90 units.
-			aLine+= Strings.Space((90 - wl)) + "*";
+			aLine+= Strings.Space(90 - wl) + "*";
 			sw.WriteLine(aLine);
 			sw.WriteLine(sen2);
 
@@ -353,7 +352,7 @@ namespace RaltaBex
 				// The name is padded to 22 units; a longer name is written as it is. The fields
 				// after it are added with ',' directly after the padding.
 				if(wl < 22) {
-					asc+= Strings.Space((22 - wl));
+					asc+= Strings.Space(22 - wl);
 				}
 
 				wn = aLine + aTxt + asc;

@@ -63,7 +63,7 @@ namespace RaltaBex {
         /// Linear search with an exact, case-sensitive comparison. The first match wins, and -1
         /// means the key is not known, so the line is skipped.
         /// </summary>
-        private int getKey(string keyStr, string[] ByVal) {
+        private int getKey(string keyStr, string[] keys) {
             int a = 0;
             int b = this.key.Length;
             while (a < b) {
@@ -167,10 +167,10 @@ namespace RaltaBex {
                             // A line with no '=' before the comment is skipped. The value is the
                             // text between the first and second '='; anything after a second '='
                             // is dropped.
-                            string[] _tmp = correntLine.Split('=');
-                            if (_tmp.Length < 2) continue;
-                            key = _tmp[0].Trim();
-                            value = _tmp[1].Trim();
+                            string[] keyValue = correntLine.Split('=');
+                            if (keyValue.Length < 2) continue;
+                            key = keyValue[0].Trim();
+                            value = keyValue[1].Trim();
 
                             eq = this.getKey(key, this.key);
                             if (eq != -1) {
