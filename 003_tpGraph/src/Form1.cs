@@ -128,7 +128,7 @@ namespace tpGraph
             penLine[8] = new Pen(Color.SkyBlue, 2);
             penLine[8].DashStyle = System.Drawing.Drawing2D.DashStyle.Dot;
 
-            int a1;
+            int lengTick;
             string str2;
             float cx = pictureBox1.Width;
             float ht = pictureBox1.Height;
@@ -161,22 +161,22 @@ namespace tpGraph
                 {
                     //--- 工具を描く ---
                     float gyy2 = ((i + 1) * gyTlCy1) - 4;
-                    g.FillRectangle(barTim2, (float)(cx - 290), gyy2, 270, 14);
-                    g.FillRectangle(barTim3, (float)(cx - 290), gyy2, 32, 14);
-                    g.FillRectangle(barTim5, (float)(cx - 260), gyy2, 32, 14);
-                    g.FillRectangle(barTim6, (float)(cx - 230), gyy2, 32, 14);
-                    g.FillRectangle(barTim1, (float)(cx - 132), gyy2, 112, 14);
-                    g.DrawRectangle(Pens.Black, (float)(cx - 290), gyy2, 270, 14);
+                    g.FillRectangle(barTim2, cx - 290, gyy2, 270, 14);
+                    g.FillRectangle(barTim3, cx - 290, gyy2, 32, 14);
+                    g.FillRectangle(barTim5, cx - 260, gyy2, 32, 14);
+                    g.FillRectangle(barTim6, cx - 230, gyy2, 32, 14);
+                    g.FillRectangle(barTim1, cx - 132, gyy2, 112, 14);
+                    g.DrawRectangle(Pens.Black, cx - 290, gyy2, 270, 14);
                     g.DrawString(tlName3[i], font2, Brushes.Black, cx - 288, gyy2 + 2);
                 }
 
                 // Connectors run from the right edge of the operation boxes (18 + 360) to the left
                 // edge of the tool boxes.
                 float gxx2 = 378;
-                float gxx3 = (float)(cx - 290);
+                float gxx3 = cx - 290;
                 // Each tool gets its own vertical lane in this gap, so the elbow lines of
                 // different tools do not overlap.
-                float gxCyTl1 = ((float)(gxx3 - gxx2)) / (noOfTl2 + 1);
+                float gxCyTl1 = (gxx3 - gxx2) / (noOfTl2 + 1);
                 int cnt1 = 0;
                 string str3 = string.Empty;
                 for (int i = 0; i < noOfTl2; i++)
@@ -194,19 +194,19 @@ namespace tpGraph
                             str3 += "," + (opNoPos[j] + 1).ToString();
                             // The +3 and +4 offsets land near the middle of the 14-pixel boxes,
                             // which start 4 pixels above their row position.
-                            float gxPs21 = (opNoPos[j] + 1) * gyOpCy1 + 3;
+                            float gyPs21 = (opNoPos[j] + 1) * gyOpCy1 + 3;
                             float gyPs22 = (i + 1) * gyTlCy1 + 4;
                             // Mode 1 draws an elbow through the tool's lane; mode 2 draws one
                             // straight line.
                             if (gCode == 1)
                             {
-                                g.DrawLine(penLine[cnt1], gxx2, gxPs21, gxx4, gxPs21);
+                                g.DrawLine(penLine[cnt1], gxx2, gyPs21, gxx4, gyPs21);
                                 g.DrawLine(penLine[cnt1], gxx4, gyPs22, gxx3, gyPs22);
-                                g.DrawLine(penLine[cnt1], gxx4, gxPs21, gxx4, gyPs22);
+                                g.DrawLine(penLine[cnt1], gxx4, gyPs21, gxx4, gyPs22);
                             }
                             else
                             {
-                                g.DrawLine(penLine[cnt1], gxx2, gxPs21, gxx3, gyPs22);
+                                g.DrawLine(penLine[cnt1], gxx2, gyPs21, gxx3, gyPs22);
                             }
                         }
                         g.DrawString(str3, font2, Brushes.Black, cx - 130, (i + 1) * gyTlCy1 - 2);
@@ -228,7 +228,7 @@ namespace tpGraph
                 string str8 = "  操作数 : " + noOfOp2.ToString() + "  工具数 : " + noOfTl2.ToString();
                 str8 = " 加工指示書 (操作,工具 系統図) ----- " + str8;
                 g.DrawString(str8, font4, barTim4, 150, 2);
-                this.Text = (str8 + "          PELROBEX Corporation");
+                this.Text = str8 + "          PELROBEX Corporation";
             }
             else if (gCode == 3) 　//切削距離と加工時間の工程別棒グラフ
             {
@@ -242,11 +242,11 @@ namespace tpGraph
                 float gxx3 = 262;
                 // gCx1 is the bar width from x 262 to the text column at cx - 109. A full-width
                 // bar stands for ten length ticks, or for the whole time axis.
-                float gCx1 = (float)(cx - 109 - gxx3);
+                float gCx1 = cx - 109 - gxx3;
                 float gyy4 = 48;
                 float gy2 = ht - 28;
                 // Rows divide the band between y 48 and ht - 28 evenly among the operations.
-                float gyOpCy2 = (float)((gy2 - gyy4) / noOfOp2);
+                float gyOpCy2 = (gy2 - gyy4) / noOfOp2;
                 float gyOpBar = gyOpCy2;
                 float gyy41 = 14;
                 float gyOpCyZr = 28;
@@ -267,15 +267,15 @@ namespace tpGraph
                 g.FillRectangle(barLeng, 176, gyOpCyZr, 36, gyy41);
                 g.DrawRectangle(Pens.Black, 176, gyOpCyZr, 36, gyy41);
                 g.DrawString("ＨＭＭ", font3, Brushes.Black, 177, gyOpLettY);
-                int cnt9;
+                int opColor;
                 for (int i = 0; i < noOfOp2; i++)
                 {
                     // Backgrounds are filled first so that the grid lines and bars drawn later
                     // stay on top.
-                    float gyy3 = (float)(i * gyOpBar + gyy4) - 1;
+                    float gyy3 = i * gyOpBar + gyy4 - 1;
                     g.FillRectangle(barTim3, 7, gyy3, 44, gyOpBar);
-                    cnt9 = getOpColor(opcode[i]);
-                    switch (cnt9)
+                    opColor = getOpColor(opcode[i]);
+                    switch (opColor)
                     {
                         case 1: brush1 = barTim1; break;
                         case 2: brush1 = barTim6; break;
@@ -285,28 +285,28 @@ namespace tpGraph
                         default: brush1 = barTim5; break;
                     }
                     g.FillRectangle(brush1, 51, gyy3, 210, gyOpBar);
-                    g.FillRectangle(barTim7, (float)(cx - 109), gyy3, 55, gyOpBar);
-                    g.FillRectangle(dashBlush, (float)(cx - 54), gyy3, 47, gyOpBar);
+                    g.FillRectangle(barTim7, cx - 109, gyy3, 55, gyOpBar);
+                    g.FillRectangle(dashBlush, cx - 54, gyy3, 47, gyOpBar);
                 }
                 //-- 棒グラフ用の軸とメモリを描く --
-                double gyy6 = 0;
+                double maxLeng = 0;
                 // The largest single operation length and time set the two scales.
-                double gxx5 = 0;
+                double maxTime = 0;
                 for (int i = 0; i < noOfOp2; i++)
                 {
-                    if (gyy6 < kLengD[i])
+                    if (maxLeng < kLengD[i])
                     {
-                        gyy6 = kLengD[i];
+                        maxLeng = kLengD[i];
                     }
-                    if (gxx5 < kTimeD[i])
+                    if (maxTime < kTimeD[i])
                     {
-                        gxx5 = kTimeD[i];
+                        maxTime = kTimeD[i];
                     }
                 }
 
                 for (int i = 0; i < (noOfOp2 + 1); i++)
                 {
-                    float gyy3 = (float)(i * gyOpBar + gyy4);
+                    float gyy3 = i * gyOpBar + gyy4;
                     g.DrawLine(Pens.DarkBlue, 6, gyy3, cx - 7, gyy3);
                 }
 
@@ -315,73 +315,72 @@ namespace tpGraph
                 g.DrawLine(Pens.DarkBlue, 6, gyy2, 6, gyOpCy3);
                 g.DrawLine(Pens.DarkBlue, 51, gyy2, 51, gyOpCy3);
                 g.DrawLine(Pens.DarkBlue, 261, gyy2, 261, gyOpCy3);
-                g.DrawLine(Pens.DarkBlue, (float)(cx - 109), gyy2, (float)(cx - 109), gyOpCy3);
-                g.DrawLine(Pens.DarkBlue, (float)(cx - 54), gyy2, (float)(cx - 54), gyOpCy3);
-                g.DrawLine(Pens.DarkBlue, (float)(cx - 7), gyy2, (float)(cx - 7), gyOpCy3);
+                g.DrawLine(Pens.DarkBlue, cx - 109, gyy2, cx - 109, gyOpCy3);
+                g.DrawLine(Pens.DarkBlue, cx - 54, gyy2, cx - 54, gyOpCy3);
+                g.DrawLine(Pens.DarkBlue, cx - 7, gyy2, cx - 7, gyOpCy3);
 
-                // The top axis shows length in ten ticks of a1, starting at x 261.
-                a1 = getMemori(gyy6);
-                float gxx1 = gyy4;
-                float gxCyCut = (float)(cx - 109 - 261) / 10;
+                // The top axis shows length in ten ticks of lengTick, starting at x 261.
+                lengTick = getMemori(maxLeng);
+                float gyAxis = gyy4;
+                float gxCyCut = (cx - 109 - 261) / 10;
                 float gxCy21;
                 for (int i = 0; i < (10 + 1); i++)
                 {
-                    gxCy21 = (float)(261 + i * gxCyCut);
-                    g.DrawLine(Pens.DarkBlue, gxCy21, gxx1, gxCy21, gxx1 - 6);
-                    str2 = (i * a1).ToString();
-                    g.DrawString(str2, font3, barTim4, gxCy21 - 10, gxx1 - 8 - 10);
+                    gxCy21 = 261 + i * gxCyCut;
+                    g.DrawLine(Pens.DarkBlue, gxCy21, gyAxis, gxCy21, gyAxis - 6);
+                    str2 = (i * lengTick).ToString();
+                    g.DrawString(str2, font3, barTim4, gxCy21 - 10, gyAxis - 8 - 10);
                     if (i > 0)
                     {
-                        g.DrawLine(penLine[8], gxCy21, gxx1, gxCy21, gyOpCy3);
+                        g.DrawLine(penLine[8], gxCy21, gyAxis, gxCy21, gyOpCy3);
                     }
                 }
-                int varUnit = 0;
-                int cnt5 = 0;
-                // varUnit receives the label step and cnt5 the unit code.
-                int a2 = getTmemori(gxx5, ref varUnit, ref cnt5);
-                gxx1 = gy2;
-                gxCyCut = (float)(cx - 109 - 261) / a2;
+                int step = 0;
+                int unitCode = 0;
+                int timeAxis = getTmemori(maxTime, ref step, ref unitCode);
+                gyAxis = gy2;
+                gxCyCut = (cx - 109 - 261) / timeAxis;
                 float gxx8;
-                // Labels run from 0 to a2 in steps of varUnit, each placed at its share of the
-                // a2-wide axis.
-                for (int i = 0; i < (a2 + varUnit); i += varUnit)
+                // Labels run from 0 to timeAxis one step apart, each placed at its share of the
+                // timeAxis-wide axis.
+                for (int i = 0; i < (timeAxis + step); i += step)
                 {
-                    gxx8 = (float)(261 + i * gxCyCut);
-                    g.DrawLine(Pens.Green, gxx8, gxx1, gxx8, gxx1 + 6);
+                    gxx8 = 261 + i * gxCyCut;
+                    g.DrawLine(Pens.Green, gxx8, gyAxis, gxx8, gyAxis + 6);
                     str2 = i.ToString();
-                    g.DrawString(str2, font3, strBrush2, gxx8 - 5, gxx1 + 2 + 6);
+                    g.DrawString(str2, font3, strBrush2, gxx8 - 5, gyAxis + 2 + 6);
                 }
-                str2 = ("単位 (分)");
-                if (cnt5 == 3)
+                str2 = "単位 (分)";
+                if (unitCode == 3)
                 {
-                    str2 = ("単位 (時間)");
+                    str2 = "単位 (時間)";
                 }
-                g.DrawString(str2, font3, strBrush2, 180, gxx1 + 2 + 6);
+                g.DrawString(str2, font3, strBrush2, 180, gyAxis + 2 + 6);
                 //-- 棒グラフの線を描く --
                 for (int i = 0; i < noOfOp2; i++)
                 {
-                    float gyLine4 = (float)(i * gyOpBar + gyy4 + gyOpCy2 / 2.0f - 7);
+                    float gyLine4 = i * gyOpBar + gyy4 + gyOpCy2 / 2.0f - 7;
                     g.DrawString(opName3[i], font2, Brushes.Black, 10, gyLine4 + 2);
                 }
                 // Each row gets two quarter-height bars that meet at its centre, length above and
                 // time below.
                 for (int i = 0; i < noOfOp2; i++)
                 {
-                    // cnt52 is the axis span in seconds: a2 minutes, or a2 hours for code 3.
-                    float cnt52 = (float)(a2 * 60.0);
-                    if (cnt5 == 3)
+                    // axisSec is the axis span in seconds: timeAxis minutes, or hours for unit code 3.
+                    float axisSec = (float)(timeAxis * 60.0);
+                    if (unitCode == 3)
                     {
-                        cnt52 = a2 * 3600;
+                        axisSec = timeAxis * 3600;
                     }
                     float gyy9 = (float)(gyOpCy2 / 4.0);
-                    float gyy8 = (float)(i * gyOpBar + gyy4 + gyOpCy2 / 2.0f);
+                    float gyy8 = i * gyOpBar + gyy4 + gyOpCy2 / 2.0f;
                     float gyy7 = gyy8 - 6;
-                    // a1 * 10 maps to the full width, so with a1 of 300 a length of 1500 fills
-                    // half.
-                    float gxLine = (float)(kLengD[i] * gCx1 / (a1 * 10));
+                    // lengTick * 10 maps to the full width, so with a tick of 300 a length of 1500
+                    // fills half.
+                    float gxLine = (float)(kLengD[i] * gCx1 / (lengTick * 10));
                     // Example: an axis of 3 minutes spans 180 s, so a 90 s operation fills half of
                     // gCx1.
-                    float gyLine = (float)(kTimeD[i] * gCx1 / cnt52);
+                    float gyLine = (float)(kTimeD[i] * gCx1 / axisSec);
                     g.FillRectangle(barTim9, gxx3, gyy8 - gyy9, gxLine, gyy9);
                     g.FillRectangle(barTim8, gxx3, gyy8, gyLine, gyy9);
                     g.DrawString(kLengStr[i].PadLeft(9), font3, strBrush, cx - 7 - 100, gyy7);
@@ -389,7 +388,7 @@ namespace tpGraph
                 }
                 str2 = " 加工指示書 (工程別 切削時間,加工時間棒ｸﾞﾗﾌ)  Ver1.1 ";
                 g.DrawString(str2, font4, barTim4, 150, 2);
-                this.Text = (str2 + "             PELROBEX Corporation");
+                this.Text = str2 + "             PELROBEX Corporation";
             }
             else if (gCode == 4)　//時間の累積棒グラフ
             {
@@ -400,10 +399,10 @@ namespace tpGraph
                 g.DrawString("加工時間合計:" + str2, font2, strBrush, 730, 1);
                 //--- 棒グラフを描く ---
                 float gxx3 = 262;
-                float gCx1 = (float)(cx - 109 - gxx3);
+                float gCx1 = cx - 109 - gxx3;
                 float gyy4 = 48;
                 float gy2 = ht - 28;
-                float gyOpCy2 = (float)((gy2 - gyy4) / noOfOp2);
+                float gyOpCy2 = (gy2 - gyy4) / noOfOp2;
                 float gyOpBar = gyOpCy2;
                 float gyy41 = 14;
                 float gyOpCyZr = 28;
@@ -411,10 +410,10 @@ namespace tpGraph
 
                 for (int i = 0; i < noOfOp2; i++)
                 {
-                    float gyy3 = (float)(i * gyOpBar + gyy4) - 1;
+                    float gyy3 = i * gyOpBar + gyy4 - 1;
                     g.FillRectangle(barTim3, 7, gyy3, 44, gyOpBar);
-                    int cnt9 = getOpColor(opcode[i]);
-                    switch (cnt9)
+                    int opColor = getOpColor(opcode[i]);
+                    switch (opColor)
                     {
                         case 1: brush1 = barTim1; break;
                         case 2: brush1 = barTim6; break;
@@ -424,8 +423,8 @@ namespace tpGraph
                         default: brush1 = barTim5; break;
                     }
                     g.FillRectangle(brush1, 51, gyy3, 210, gyOpBar);
-                    g.FillRectangle(barTim7, (float)(cx - 109), gyy3, 55, gyOpBar);
-                    g.FillRectangle(dashBlush, (float)(cx - 54), gyy3, 47, gyOpBar);
+                    g.FillRectangle(barTim7, cx - 109, gyy3, 55, gyOpBar);
+                    g.FillRectangle(dashBlush, cx - 54, gyy3, 47, gyOpBar);
                 }
                 //--- 凡例表示 ---
                 g.FillRectangle(barTim1, 3, gyOpCyZr, 28, gyy41);
@@ -445,15 +444,15 @@ namespace tpGraph
                 g.DrawString("ＨＭＭ", font3, Brushes.Black, 177, gyOpLettY);
                 // The time scale is the sum of all operation times, so the last cumulative bar
                 // reaches the end of the axis.
-                double gxx5 = 0;
+                double allTime = 0;
                 for (int i = 0; i < noOfOp2; i++)
                 {
-                    gxx5 += kTimeD[i];
+                    allTime += kTimeD[i];
                 }
 
                 for (int i = 0; i < (noOfOp2 + 1); i++)
                 {
-                    float gyy3 = (float)(i * gyOpBar + gyy4);
+                    float gyy3 = i * gyOpBar + gyy4;
                     g.DrawLine(Pens.DarkBlue, 6, gyy3, cx - 7, gyy3);
                 }
 
@@ -462,80 +461,78 @@ namespace tpGraph
                 g.DrawLine(Pens.DarkBlue, 6, gyy2, 6, gyOpCy3);
                 g.DrawLine(Pens.DarkBlue, 51, gyy2, 51, gyOpCy3);
                 g.DrawLine(Pens.DarkBlue, 261, gyy2, 261, gyOpCy3);
-                g.DrawLine(Pens.DarkBlue, (float)(cx - 109), gyy2, (float)(cx - 109), gyOpCy3);
-                g.DrawLine(Pens.DarkBlue, (float)(cx - 54), gyy2, (float)(cx - 54), gyOpCy3);
-                g.DrawLine(Pens.DarkBlue, (float)(cx - 7), gyy2, (float)(cx - 7), gyOpCy3);
+                g.DrawLine(Pens.DarkBlue, cx - 109, gyy2, cx - 109, gyOpCy3);
+                g.DrawLine(Pens.DarkBlue, cx - 54, gyy2, cx - 54, gyOpCy3);
+                g.DrawLine(Pens.DarkBlue, cx - 7, gyy2, cx - 7, gyOpCy3);
 
-                int cnt5 = 0;
-                int a2 = 0;
-                // Here cnt5 receives the label step and a2 the unit code, the reverse of the names
-                // used in mode 3.
-                int a3 = getTmemori(gxx5, ref cnt5, ref a2);
+                int step = 0;
+                int unitCode = 0;
+                int timeAxis = getTmemori(allTime, ref step, ref unitCode);
                 string str4 = "単位 (分)";
-                if (a2 == 3)
+                if (unitCode == 3)
                 {
-                    str4 = ("単位 (時間)");
+                    str4 = "単位 (時間)";
                 }
-                float gxx1 = gyy4;
-                float gxCyCut = (float)(cx - 109 - 261) / a3;
+                float gyAxis = gyy4;
+                float gxCyCut = (cx - 109 - 261) / timeAxis;
                 // The same time scale is labelled along both the top and bottom edges.
-                for (int i = 0; i < (a3 + cnt5); i += cnt5)
+                for (int i = 0; i < (timeAxis + step); i += step)
                 {
-                    float gxx9 = (float)(261 + i * gxCyCut);
-                    g.DrawLine(Pens.DarkGreen, gxx9, gxx1, gxx9, gxx1 - 6);
+                    float gxx9 = 261 + i * gxCyCut;
+                    g.DrawLine(Pens.DarkGreen, gxx9, gyAxis, gxx9, gyAxis - 6);
                     str2 = i.ToString();
-                    g.DrawString(str2, font3, strBrush2, gxx9 - 5, gxx1 - 8 - 10);
+                    g.DrawString(str2, font3, strBrush2, gxx9 - 5, gyAxis - 8 - 10);
                 }
-                g.DrawString(str4, font3, strBrush2, cx - 80, gxx1 - 8 - 10);
-                gxx1 = gy2;
-                gxCyCut = (float)(cx - 109 - 261) / a3;
-                float cnt53;
-                for (int i = 0; i < (a3 + cnt5); i += cnt5)
+                g.DrawString(str4, font3, strBrush2, cx - 80, gyAxis - 8 - 10);
+                gyAxis = gy2;
+                gxCyCut = (cx - 109 - 261) / timeAxis;
+                float gxx8;
+                for (int i = 0; i < (timeAxis + step); i += step)
                 {
-                    cnt53 = (float)(261 + i * gxCyCut);
-                    g.DrawLine(Pens.Green, cnt53, gxx1, cnt53, gxx1 + 6);
+                    gxx8 = 261 + i * gxCyCut;
+                    g.DrawLine(Pens.Green, gxx8, gyAxis, gxx8, gyAxis + 6);
                     str2 = i.ToString();
-                    g.DrawString(str2, font3, strBrush2, cnt53 - 5, gxx1 + 2 + 6);
+                    g.DrawString(str2, font3, strBrush2, gxx8 - 5, gyAxis + 2 + 6);
                 }
-                g.DrawString(str4, font3, strBrush2, 180, gxx1 + 2 + 6);
+                g.DrawString(str4, font3, strBrush2, 180, gyAxis + 2 + 6);
                 for (int i = 0; i < noOfOp2; i++)
                 {
-                    float gyLine4 = (float)(i * gyOpCy2 + gyy4 + gyOpCy2 / 2.0f - 7);
+                    float gyLine4 = i * gyOpCy2 + gyy4 + gyOpCy2 / 2.0f - 7;
                     g.DrawString(opName3[i], font2, Brushes.Black, 10, gyLine4 + 2);
                 }
-                double[] cnt51 = new double[noOfOp2];
+                double[] cumTime = new double[noOfOp2];
                 // totalTime is rebuilt as a running sum after the header has already printed the
                 // value read from the file.
                 totalTime = 0;
                 for (int i = 0; i < noOfOp2; i++)
                 {
                     totalTime += kTimeD[i];
-                    cnt51[i] = totalTime;
+                    cumTime[i] = totalTime;
                 }
                 for (int i = 0; i < noOfOp2; i++)
                 {
-                    float cnt52 = (float)(a3 * 60.0);
-                    if (a2 == 3)
+                    float axisSec = (float)(timeAxis * 60.0);
+                    if (unitCode == 3)
                     {
-                        cnt52 = a3 * 3600;
+                        axisSec = timeAxis * 3600;
                     }
                     float gyy9 = (float)(gyOpCy2 / 4.0);
                     float gyy8 = (float)(i * gyOpCy2 + gyy4 + gyOpCy2 / 2.0);
                     float gyy7 = gyy8 - 5;
-                    float gxLine = (float)(kTimeD[i] * gCx1 / cnt52);
+                    float gxLine = (float)(kTimeD[i] * gCx1 / axisSec);
                     // The upper bar is the operation's own time and the lower bar the running
                     // total. Example: times of 60, 120 and 30 s give lower bars of 60, 180 and 210
                     // s.
-                    float gyLine = (float)(cnt51[i] * gCx1 / cnt52);
-                    string cnt54 = getTimeStr(cnt51[i]);
+                    float gyLine = (float)(cumTime[i] * gCx1 / axisSec);
+                    string cumStr = getTimeStr(cumTime[i]);
                     g.FillRectangle(barTim9, gxx3, gyy8 - gyy9, gxLine, gyy9);
                     g.FillRectangle(barTim8, gxx3, gyy8, gyLine, gyy9);
                     g.DrawString(kTimeStr[i], font3, strBrush, cx - 7 - 100, gyy7);
-                    g.DrawString(cnt54, font3, strBrush, cx - 7 - 45, gyy7);
+                    g.DrawString(cumStr, font3, strBrush, cx - 7 - 45, gyy7);
                 }
                 str2 = " 加工指示書 (工程別 累積切削時間棒ｸﾞﾗﾌ) Ver1.1 ";
                 g.DrawString(str2, font4, barTim4, 150, 2);
-                this.Text = (str2 + "             PELROBEX Corporation");
+                this.Text = str2 + "             PELROBEX Corporation";
             }
             else if (gCode == 5)　//時間の工具カートリッジ棒グラフ
             {
@@ -547,24 +544,24 @@ namespace tpGraph
                 //--- 棒グラフを描く ---
                 float gxx3 = 241;
                 // Per-tool chart: the six text columns end at x 240, so bars start at 241.
-                float gCx1 = (float)(cx - 109 - gxx3);
+                float gCx1 = cx - 109 - gxx3;
                 float gyy4 = 48;
                 float gy2 = ht - 28;
                 // Rows are shared among tools instead of operations.
-                float gyTlCy2 = (float)((gy2 - gyy4) / noOfTl2);
+                float gyTlCy2 = (gy2 - gyy4) / noOfTl2;
                 float gyTlBar = gyTlCy2;
 
                 for (int i = 0; i < noOfTl2; i++)
                 {
-                    float gyy3 = (float)(i * gyTlBar + gyy4);
+                    float gyy3 = i * gyTlBar + gyy4;
                     g.FillRectangle(barTim3, 7, gyy3, 35, gyTlBar);
                     g.FillRectangle(barTim1, 42, gyy3, 35, gyTlBar);
                     g.FillRectangle(barTim2, 77, gyy3, 35, gyTlBar);
                     g.FillRectangle(barLeng, 112, gyy3, 44, gyTlBar);
                     g.FillRectangle(barTim7, 154, gyy3, 70, gyTlBar);
                     g.FillRectangle(barTm, 224, gyy3, 16, gyTlBar);
-                    g.FillRectangle(barTim7, (float)(cx - 109), gyy3, 55, gyTlBar);
-                    g.FillRectangle(dashBlush, (float)(cx - 54), gyy3, 47, gyTlBar);
+                    g.FillRectangle(barTim7, cx - 109, gyy3, 55, gyTlBar);
+                    g.FillRectangle(dashBlush, cx - 54, gyy3, 47, gyTlBar);
                 }
 
                 float gyy2 = gyy4;
@@ -574,73 +571,73 @@ namespace tpGraph
                 g.DrawLine(Pens.DarkBlue, 76, gyy2, 76, gyTlCy3);
                 g.DrawLine(Pens.DarkBlue, 111, gyy2, 111, gyTlCy3);
                 g.DrawLine(Pens.DarkBlue, 153, gyy2, 153, gyTlCy3);
-                g.DrawLine(Pens.DarkBlue, (float)(cx - 109), gyy2, (float)(cx - 109), gyTlCy3);
-                g.DrawLine(Pens.DarkBlue, (float)(cx - 54), gyy2, (float)(cx - 54), gyTlCy3);
-                g.DrawLine(Pens.DarkBlue, (float)(cx - 7), gyy2, (float)(cx - 7), gyTlCy3);
+                g.DrawLine(Pens.DarkBlue, cx - 109, gyy2, cx - 109, gyTlCy3);
+                g.DrawLine(Pens.DarkBlue, cx - 54, gyy2, cx - 54, gyTlCy3);
+                g.DrawLine(Pens.DarkBlue, cx - 7, gyy2, cx - 7, gyTlCy3);
 
                 // The longest tool length and the longest tool time set the two scales.
-                double gxx5 = 0;
-                double gxx7 = 0;
+                double maxLeng = 0;
+                double maxTime = 0;
                 for (int i = 0; i < noOfTl2; i++)
                 {
-                    if (gxx5 < tKLengD[i])
+                    if (maxLeng < tKLengD[i])
                     {
-                        gxx5 = tKLengD[i];
+                        maxLeng = tKLengD[i];
                     }
-                    if (gxx7 < tKTimeD[i])
+                    if (maxTime < tKTimeD[i])
                     {
-                        gxx7 = tKTimeD[i];
+                        maxTime = tKTimeD[i];
                     }
                 }
 
                 for (int i = 0; i < noOfTl2 + 1; i++)
                 {
-                    float gyy3 = (float)(i * gyTlBar + gyy4);
+                    float gyy3 = i * gyTlBar + gyy4;
                     g.DrawLine(Pens.DarkBlue, 6, gyy3, cx - 7, gyy3);
                 }
 
-                a1 = getMemori(gxx5);
-                float gxx1 = gyy4;
-                float gxCyCut = (float)(cx - 109 - gxx3) / 10;
-                float cnt1;
+                lengTick = getMemori(maxLeng);
+                float gyAxis = gyy4;
+                float gxCyCut = (cx - 109 - gxx3) / 10;
+                float gxCy21;
                 for (int i = 0; i < (10 + 1); i++)
                 {
-                    cnt1 = (float)(gxx3 - 1 + i * gxCyCut);
-                    g.DrawLine(Pens.DarkBlue, cnt1, gxx1, cnt1, gxx1 - 6);
-                    str2 = (i * a1).ToString();
-                    g.DrawString(str2, font3, Brushes.Blue, cnt1 - 10, gxx1 - 8 - 10);
+                    gxCy21 = gxx3 - 1 + i * gxCyCut;
+                    g.DrawLine(Pens.DarkBlue, gxCy21, gyAxis, gxCy21, gyAxis - 6);
+                    str2 = (i * lengTick).ToString();
+                    g.DrawString(str2, font3, Brushes.Blue, gxCy21 - 10, gyAxis - 8 - 10);
                     if (i > 0)
                     {
-                        g.DrawLine(penLine[8], cnt1, gxx1, cnt1, gy2);
+                        g.DrawLine(penLine[8], gxCy21, gyAxis, gxCy21, gy2);
                     }
                 }
 
-                int cnt2 = 0;
-                int cnt3 = 0;
-                int cnt4 = getTmemori(gxx7, ref cnt2, ref cnt3);
-                gxx1 = gy2;
-                gxCyCut = (float)(cx - 109 - gxx3) / cnt4;
+                int step = 0;
+                int unitCode = 0;
+                int timeAxis = getTmemori(maxTime, ref step, ref unitCode);
+                gyAxis = gy2;
+                gxCyCut = (cx - 109 - gxx3) / timeAxis;
                 float gxx8;
-                for (int i = 0; i < (cnt4 + cnt2); i += cnt2)
+                for (int i = 0; i < (timeAxis + step); i += step)
                 {
-                    gxx8 = (float)(gxx3 - 1 + i * gxCyCut);
-                    g.DrawLine(Pens.Green, gxx8, gxx1, gxx8, gxx1 + 6);
+                    gxx8 = gxx3 - 1 + i * gxCyCut;
+                    g.DrawLine(Pens.Green, gxx8, gyAxis, gxx8, gyAxis + 6);
                     str2 = i.ToString();
-                    g.DrawString(str2, font3, strBrush2, gxx8 - 5, gxx1 + 2 + 6);
+                    g.DrawString(str2, font3, strBrush2, gxx8 - 5, gyAxis + 2 + 6);
                 }
                 //--- print 右下の単位 ---
-                str2 = ("単位 (分)");
-                if (cnt3 == 3)
+                str2 = "単位 (分)";
+                if (unitCode == 3)
                 {
-                    str2 = ("単位 (時間)");
+                    str2 = "単位 (時間)";
                 }
-                g.DrawString(str2, font3, strBrush2, 140, gxx1 + 2 + 6);
+                g.DrawString(str2, font3, strBrush2, 140, gyAxis + 2 + 6);
                 //--- 棒グラフ用の線を描く ---
                 for (int i = 0; i < noOfTl2; i++)
                 {
                     // The operation count is padded to two characters to fit its 16-pixel column.
                     str2 = tTlOpCntD[i].ToString().PadLeft(2);
-                    float gyLine4 = (float)(i * gyTlBar + gyy4 + gyTlBar / 2.0f - 7);
+                    float gyLine4 = i * gyTlBar + gyy4 + gyTlBar / 2.0f - 7;
                     g.DrawString(tTlNoStr[i], font2, Brushes.Black, 8, gyLine4 + 2);
                     g.DrawString(tTlLoff[i], font2, Brushes.Black, 43, gyLine4 + 2);
                     g.DrawString(tTlDoff[i], font2, Brushes.Black, 78, gyLine4 + 2);
@@ -650,22 +647,22 @@ namespace tpGraph
                 }
                 for (int i = 0; i < noOfTl2; i++)
                 {
-                    float cnt52 = cnt4 * 60;
-                    if (cnt3 == 3)
+                    float axisSec = timeAxis * 60;
+                    if (unitCode == 3)
                     {
-                        cnt52 = cnt4 * 3600;
+                        axisSec = timeAxis * 3600;
                     }
                     float gyy9 = (float)(gyTlBar / 4.0);
                     float gyy8 = (float)(i * gyTlBar + gyy4 + gyTlBar / 2.0);
                     float gyy7 = gyy8 - 6;
-                    float gxLine = (float)(tKLengD[i] * gCx1 / (a1 * 10));
-                    float gyLine = (float)(tKTimeD[i] * gCx1 / cnt52);
-                    string cnt51 = tKLengD[i].ToString("####0.000");
-                    string cnt54 = getTimeStr(tKTimeD[i]);
+                    float gxLine = (float)(tKLengD[i] * gCx1 / (lengTick * 10));
+                    float gyLine = (float)(tKTimeD[i] * gCx1 / axisSec);
+                    string lengStr = tKLengD[i].ToString("####0.000");
+                    string timeStr = getTimeStr(tKTimeD[i]);
                     g.FillRectangle(barTim9, 241, gyy8 - gyy9, gxLine, gyy9);
                     g.FillRectangle(barTim8, 241, gyy8, gyLine, gyy9);
-                    g.DrawString(cnt51, font3, strBrush, cx - 7 - 100, gyy7);
-                    g.DrawString(cnt54, font3, strBrush, cx - 7 - 45, gyy7);
+                    g.DrawString(lengStr, font3, strBrush, cx - 7 - 100, gyy7);
+                    g.DrawString(timeStr, font3, strBrush, cx - 7 - 45, gyy7);
                 }
                 e.Graphics.DrawLine(Pens.DarkBlue, 224, gyy2, 224, gyTlCy3);
                 e.Graphics.DrawLine(Pens.DarkBlue, 240, gyy2, 240, gyTlCy3);
@@ -705,17 +702,17 @@ namespace tpGraph
             // Encoding.Default is the system ANSI code page, so names must be written in that code
             // page to read back correctly.
             StreamReader sr = new StreamReader(fName, Encoding.Default);
-            string strg9;
-            int a8; string[] s;
+            string line;
+            int mode; string[] s;
             s = sr.ReadLine().Split('=');
-            a8 = Convert.ToInt32(s[1]);
+            mode = Convert.ToInt32(s[1]);
             s = sr.ReadLine().Split('=');
             noOfOp2 = Convert.ToInt32(s[1]);
             s = sr.ReadLine().Split('=');
             noOfTl2 = Convert.ToInt32(s[1]);
             // Modes 1 and 2 carry three lines per operation (name, tool number, slot) and three
             // per tool (name, tool number, slot). Any other mode carries the chart data below.
-            if (a8 == 1 || a8 == 2)
+            if (mode == 1 || mode == 2)
             {
                 // Array.Resize keeps existing elements and allocates only when the length changes,
                 // so repeated paints reuse the same arrays.
@@ -728,18 +725,18 @@ namespace tpGraph
                 for (int i = 0; i < noOfOp2; i++)
                 {
                     opName3[i] = sr.ReadLine();
-                    strg9 = sr.ReadLine();
-                    opTlNo2[i] = Convert.ToInt32(strg9);
-                    strg9 = sr.ReadLine();
-                    tlOpSlot[i] = Convert.ToInt32(strg9);
+                    line = sr.ReadLine();
+                    opTlNo2[i] = Convert.ToInt32(line);
+                    line = sr.ReadLine();
+                    tlOpSlot[i] = Convert.ToInt32(line);
                 }
                 for (int i = 0; i < noOfTl2; i++)
                 {
                     tlName3[i] = sr.ReadLine();
-                    strg9 = sr.ReadLine();
-                    tlNo2[i] = Convert.ToInt32(strg9);
-                    strg9 = sr.ReadLine();
-                    tTlSlot[i] = Convert.ToInt32(strg9);
+                    line = sr.ReadLine();
+                    tlNo2[i] = Convert.ToInt32(line);
+                    line = sr.ReadLine();
+                    tTlSlot[i] = Convert.ToInt32(line);
                 }
             }
             else
@@ -762,13 +759,13 @@ namespace tpGraph
                 // and the time as display text. The charts treat time as seconds.
                 for (int i = 0; i < noOfOp2; i++)
                 {
-                    strg9 = sr.ReadLine();
-                    opcode[i] = Convert.ToInt32(strg9);
+                    line = sr.ReadLine();
+                    opcode[i] = Convert.ToInt32(line);
                     opName3[i] = sr.ReadLine();
-                    strg9 = sr.ReadLine();
-                    kLengD[i] = Convert.ToDouble(strg9);
-                    strg9 = sr.ReadLine();
-                    kTimeD[i] = Convert.ToDouble(strg9);
+                    line = sr.ReadLine();
+                    kLengD[i] = Convert.ToDouble(line);
+                    line = sr.ReadLine();
+                    kTimeD[i] = Convert.ToDouble(line);
                     kLengStr[i] = sr.ReadLine();
                     kTimeStr[i] = sr.ReadLine();
                 }
@@ -779,52 +776,52 @@ namespace tpGraph
                     tTlNoStr[i] = sr.ReadLine();
                     tTlLoff[i] = sr.ReadLine();
                     tTlDoff[i] = sr.ReadLine();
-                    strg9 = sr.ReadLine();
-                    tTlDia[i] = strg9;
+                    line = sr.ReadLine();
+                    tTlDia[i] = line;
                     tTlTypeName[i] = sr.ReadLine();
-                    strg9 = sr.ReadLine();
-                    tKLengD[i] = Convert.ToDouble(strg9);
-                    strg9 = sr.ReadLine();
-                    tKTimeD[i] = Convert.ToDouble(strg9);
-                    strg9 = sr.ReadLine();
-                    tTlOpCntD[i] = Convert.ToDouble(strg9);
+                    line = sr.ReadLine();
+                    tKLengD[i] = Convert.ToDouble(line);
+                    line = sr.ReadLine();
+                    tKTimeD[i] = Convert.ToDouble(line);
+                    line = sr.ReadLine();
+                    tTlOpCntD[i] = Convert.ToDouble(line);
                 }
                 // Two trailing lines hold the overall cutting length and machining time printed in
                 // the chart headers.
-                strg9 = sr.ReadLine();
-                totalLeng = Convert.ToDouble(strg9);
-                strg9 = sr.ReadLine();
-                totalTime = Convert.ToDouble(strg9);
+                line = sr.ReadLine();
+                totalLeng = Convert.ToDouble(line);
+                line = sr.ReadLine();
+                totalTime = Convert.ToDouble(line);
             }
             sr.Close();
             sr.Dispose();
             // The mode returned here selects the drawing branch in pictureBox1_Paint.
-            return a8;
+            return mode;
         }
         //=====controll操作タイプ判定処理=====
         private int getOpColor(int opcode)
         {
             // Maps an operation code to a category. The paint code gives 1 to 5 the legend colours
             // and draws 6, 50 and 100 alike with its default fill.
-            int cnt;
+            int color;
             // Leading zeros in these labels are plain decimal, since C# has no octal literals:
             // 0010 is ten and 0132 is one hundred thirty-two.
             switch (opcode)
             {
-                case 0001: cnt = 1; break;
-                case 0002: cnt = 2; break;
-                case 0003: cnt = 3; break;
-                case 0010: cnt = 4; break;
-                case 0015: cnt = 4; break;
-                case 0132: cnt = 5; break;
-                case 0134: cnt = 5; break;
-                case 0136: cnt = 6; break;
-                case 0137: cnt = 6; break;
-                case 0138: cnt = 6; break;
-                case 0018: cnt = 50; break;
-                default: cnt = 100; break;
+                case 0001: color = 1; break;
+                case 0002: color = 2; break;
+                case 0003: color = 3; break;
+                case 0010: color = 4; break;
+                case 0015: color = 4; break;
+                case 0132: color = 5; break;
+                case 0134: color = 5; break;
+                case 0136: color = 6; break;
+                case 0137: color = 6; break;
+                case 0138: color = 6; break;
+                case 0018: color = 50; break;
+                default: color = 100; break;
             }
-            return cnt;
+            return color;
         }
 
         //=====グラフメモリを求める処理===
@@ -835,15 +832,15 @@ namespace tpGraph
             // ten. Example: 2345 rounds up to 3000 and returns 300, an exact 2000 returns 200, and
             // 0 returns 0.
             double q;
-            if (data < (double)1000.0)
+            if (data < 1000.0)
             {
                 q = 100;
             }
-            else if (data < (double)10000.0)
+            else if (data < 10000.0)
             {
                 q = 1000;
             }
-            else if (data < (double)100000.0)
+            else if (data < 100000.0)
             {
                 q = 10000;
             }
@@ -856,13 +853,13 @@ namespace tpGraph
             double t;
             if (cnt == s)
             {
-                t = (cnt * q);
+                t = cnt * q;
             }
             else
             {
-                t = ((cnt + 1) * q);
+                t = (cnt + 1) * q;
             }
-            return (int)(t / (double)10.0);
+            return (int)(t / 10.0);
         }
 
         /// <summary>
@@ -881,7 +878,7 @@ namespace tpGraph
                 tt = data / 60;
                 if ((int)tt == tt)
                 {
-                    d = (int)(tt);
+                    d = (int)tt;
                 }
                 else
                 {
@@ -894,7 +891,7 @@ namespace tpGraph
                 tt = data / 600;
                 if ((int)tt == tt)
                 {
-                    d = (int)(tt) * 10;
+                    d = (int)tt * 10;
                 }
                 else
                 {
@@ -907,7 +904,7 @@ namespace tpGraph
                 tt = data / 3600;
                 if ((int)tt == tt)
                 {
-                    d = (int)(tt);
+                    d = (int)tt;
                 }
                 else
                 {
@@ -928,7 +925,7 @@ namespace tpGraph
                     return i;
                 }
             }
-            return (-1);
+            return -1;
         }
 
         //== 工程Noと同じ工具番号を検索して行数を求める処理 ==
@@ -956,15 +953,13 @@ namespace tpGraph
         /// </summary>
         private string getTimeStr(double tData)
         {
-            int a, b, c, x;
-            string s1 = "";
+            int hh, mm, ss, x;
             x = (int)tData;
-            a = x / 3600;
-            x = x - (3600 * a);
-            b = x / 60;
-            c = x - (60 * b);
-            s1 = a.ToString("00:") + b.ToString("00:") + c.ToString("00");
-            return s1;
+            hh = x / 3600;
+            x = x - (3600 * hh);
+            mm = x / 60;
+            ss = x - (60 * mm);
+            return hh.ToString("00:") + mm.ToString("00:") + ss.ToString("00");
 
         }
 
