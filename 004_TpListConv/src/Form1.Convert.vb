@@ -71,7 +71,7 @@ Partial Public Class Form1
         End If
 
         ' The main file is always written first, whichever optional files are requested.
-        Dim b As Boolean = makeMainPFile()
+        makeMainPFile()
 
         If TextBox50.Text <> String.Empty Then
 
@@ -80,7 +80,7 @@ Partial Public Class Form1
         End If
         If TextBox51.Text <> String.Empty Then
 
-            Dim ret As Integer = makeHtmlPFile()
+            makeHtmlPFile()
 
         End If
 
@@ -303,7 +303,7 @@ Partial Public Class Form1
         desFile.WriteLine("コメント           = ")
         desFile.WriteLine("")
 
-        Dim i, j, k, l, bNo, shNo, shNo2 As Integer
+        Dim i, l, bNo, shNo As Integer
 
         ' The earlier attribute is copied into attriNoHtm before getAttri overwrites attriNo, so
         ' this copy must stay ahead of the assignment.

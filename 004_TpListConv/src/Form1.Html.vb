@@ -22,7 +22,6 @@ Partial Public Class Form1
         ' backslash, so desFolder must not already end in one.
         htmlPFile = desFolder & "\" & TextBox51.Text
         Dim htmlPF As System.IO.StreamWriter
-        Dim leng As Integer
 
         'HTML用制御ファイル
         Dim outFile As String = "pelrobexTpList1.html"
@@ -135,22 +134,17 @@ Partial Public Class Form1
 
         '基本情報
         Dim idx2 As Integer = 0
-        Dim nickname As String
-        Dim mtl As String
-        Dim user1 As String
-        Dim pcname As String
-        Dim note As String
         ' Each basic-info row takes its label from qTable1 at the same index and its five values
         ' from sub-items 3 to 7 of ListView7. Both must therefore hold at least noOfQt entries in
         ' the same order, and every row needs at least eight sub-items.
         For idx2 = 0 To noOfQt - 1
-            nickname = ListView7.Items(idx2).SubItems(3).Text
-            mtl = ListView7.Items(idx2).SubItems(4).Text
-            user1 = ListView7.Items(idx2).SubItems(5).Text
-            pcname = ListView7.Items(idx2).SubItems(6).Text
-            note = ListView7.Items(idx2).SubItems(7).Text
+            tb11 = ListView7.Items(idx2).SubItems(3).Text
+            tb12 = ListView7.Items(idx2).SubItems(4).Text
+            tb13 = ListView7.Items(idx2).SubItems(5).Text
+            tb14 = ListView7.Items(idx2).SubItems(6).Text
+            tb15 = ListView7.Items(idx2).SubItems(7).Text
             atr1 = qTable1(idx2) & ","
-            setGloval(nickname, mtl, user1, pcname, note, atr1, bkColer2, htmlPF)
+            setGloval(tb11, tb12, tb13, tb14, tb15, atr1, bkColer2, htmlPF)
         Next
 
         ' This separator ends the global section in the same way each sheet section is ended
@@ -161,31 +155,31 @@ Partial Public Class Form1
         'sheet部の出力
         Dim bkColer1 As String = "70,#FFFF99, #FFFFFF, 左"  'tableのbgcolerで幅と色指定用
         Dim idx As Integer = 1
-        Dim i11 As Integer
-        i11 = 4
-        Dim sheetNo, sheetIdx, sheetKind As Integer
+        Dim otherIdx As Integer
+        otherIdx = 4
+        Dim shNo, sheetKind As Integer
         Dim tb1, tb2, tbb, atrStr As String
 
         'ボーリング用
         If noOfSheet >= 1 Then
-            sheetIdx = attriNoHtm(0)
+            sheetKind = attriNoHtm(0)
             htmlPF.WriteLine("")
 
             ' Sheets whose attribute is 0 take numbers counting up from 1, and all other sheets
             ' take numbers counting up from 4, each in the order the sheets are written. The same
             ' rule is repeated for every sheet below and must stay identical in each block.
-            If sheetIdx = 0 Then
-                sheetNo = idx
+            If sheetKind = 0 Then
+                shNo = idx
                 idx += 1
             Else
-                sheetNo = i11
-                i11 += 1
+                shNo = otherIdx
+                otherIdx += 1
             End If
-            htmlPF.WriteLine("[sheet" & sheetNo.ToString & "]")
+            htmlPF.WriteLine("[sheet" & shNo.ToString & "]")
             htmlPF.WriteLine("")
             ' The attribute line and its blank line are written only when getAtrStr returns a
             ' non-empty string, so a sheet may begin directly with its item rows.
-            atrStr = getAtrStr(sheetIdx)
+            atrStr = getAtrStr(sheetKind)
             If atrStr <> String.Empty Then
                 htmlPF.WriteLine(atrStr)
                 htmlPF.WriteLine("")
@@ -227,19 +221,19 @@ Partial Public Class Form1
 
         'ミル用
         If noOfSheet >= 2 Then
-            sheetIdx = attriNoHtm(1)
+            sheetKind = attriNoHtm(1)
             htmlPF.WriteLine("")
 
-            If sheetIdx = 0 Then
-                sheetNo = idx
+            If sheetKind = 0 Then
+                shNo = idx
                 idx += 1
             Else
-                sheetNo = i11
-                i11 += 1
+                shNo = otherIdx
+                otherIdx += 1
             End If
-            htmlPF.WriteLine("[sheet" & sheetNo.ToString & "]")
+            htmlPF.WriteLine("[sheet" & shNo.ToString & "]")
             htmlPF.WriteLine("")
-            atrStr = getAtrStr(sheetIdx)
+            atrStr = getAtrStr(sheetKind)
             If atrStr <> String.Empty Then
                 htmlPF.WriteLine(atrStr)
                 htmlPF.WriteLine("")
@@ -271,20 +265,20 @@ Partial Public Class Form1
 
         '旋盤用
         If noOfSheet >= 3 Then
-            sheetIdx = attriNoHtm(2)
+            sheetKind = attriNoHtm(2)
 
             htmlPF.WriteLine("")
 
-            If sheetIdx = 0 Then
-                sheetNo = idx
+            If sheetKind = 0 Then
+                shNo = idx
                 idx += 1
             Else
-                sheetNo = i11
-                i11 += 1
+                shNo = otherIdx
+                otherIdx += 1
             End If
-            htmlPF.WriteLine("[sheet" & sheetNo.ToString & "]")
+            htmlPF.WriteLine("[sheet" & shNo.ToString & "]")
             htmlPF.WriteLine("")
-            atrStr = getAtrStr(sheetIdx)
+            atrStr = getAtrStr(sheetKind)
             If atrStr <> String.Empty Then
                 htmlPF.WriteLine(atrStr)
                 htmlPF.WriteLine("")
@@ -315,20 +309,20 @@ Partial Public Class Form1
 
         '打ち抜き
         If noOfSheet >= 4 Then
-            sheetIdx = attriNoHtm(3)
+            sheetKind = attriNoHtm(3)
 
             htmlPF.WriteLine("")
 
-            If sheetIdx = 0 Then
-                sheetNo = idx
+            If sheetKind = 0 Then
+                shNo = idx
                 idx += 1
             Else
-                sheetNo = i11
-                i11 += 1
+                shNo = otherIdx
+                otherIdx += 1
             End If
-            htmlPF.WriteLine("[sheet" & sheetNo.ToString & "]")
+            htmlPF.WriteLine("[sheet" & shNo.ToString & "]")
             htmlPF.WriteLine("")
-            atrStr = getAtrStr(sheetIdx)
+            atrStr = getAtrStr(sheetKind)
             If atrStr <> String.Empty Then
                 htmlPF.WriteLine(atrStr)
                 htmlPF.WriteLine("")
@@ -359,20 +353,20 @@ Partial Public Class Form1
 
         'レーザー
         If noOfSheet >= 5 Then
-            sheetIdx = attriNoHtm(4)
+            sheetKind = attriNoHtm(4)
 
             htmlPF.WriteLine("")
 
-            If sheetIdx = 0 Then
-                sheetNo = idx
+            If sheetKind = 0 Then
+                shNo = idx
                 idx += 1
             Else
-                sheetNo = i11
-                i11 += 1
+                shNo = otherIdx
+                otherIdx += 1
             End If
-            htmlPF.WriteLine("[sheet" & sheetNo.ToString & "]")
+            htmlPF.WriteLine("[sheet" & shNo.ToString & "]")
             htmlPF.WriteLine("")
-            atrStr = getAtrStr(sheetIdx)
+            atrStr = getAtrStr(sheetKind)
             If atrStr <> String.Empty Then
                 htmlPF.WriteLine(atrStr)
                 htmlPF.WriteLine("")
@@ -463,13 +457,12 @@ Partial Public Class Form1
     ''' </summary>
     Private Function makeFile(ByVal path As String) As String
         Dim pos As Integer
-        Dim path2 As String = path
 
-        pos = path2.LastIndexOf("\")
+        pos = path.LastIndexOf("\")
         If pos = -1 Then
-            Return path2
+            Return path
         Else
-            Return path2.Substring(pos + 1)
+            Return path.Substring(pos + 1)
         End If
     End Function
 
