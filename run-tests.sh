@@ -5,6 +5,8 @@ set -u
 cd "$(dirname "$0")"
 dotnet build TpTools.slnx -nologo -v q || exit 1
 export MONO_IOMAP=all DISPLAY="${DISPLAY:-:99}"
+# Mono's file dialog remembers its last folder there and hangs when that folder is gone.
+rm -f "$HOME/.mono/mwf_config"
 passed=0 failed=0 rc=0
 for exe in */test/bin/Debug/*.Tests.exe; do
   out=$(cd "$(dirname "$exe")" && mono "$(basename "$exe")" -noColor -parallelMode none 2>&1)
